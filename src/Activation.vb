@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Security.Cryptography
-Module Activation
+Public Module Activation
 
 #Region " Common Public Variable "
     Public g_strskinName As String = "Blue"
@@ -71,13 +71,13 @@ Module Activation
     End Sub
     Public Property DateConst() As String
         Get
-            ' Refreshed from g_const on every read, so g_const holds the current format.
-            g_dateformat = g_const.DateFormat
+            ' Refreshed from g_dateconst on every read, so g_dateconst holds the current format.
+            g_dateformat = g_dateconst
             Return g_dateformat
         End Get
         Set(ByVal value As String)
             g_dateformat = value
-            g_const.DateFormat = value
+            g_dateconst = value
         End Set
     End Property
 
@@ -106,7 +106,7 @@ Module Activation
         ' Free mode only if every license is transferred; with a LicenseCount of 0 the loop never
         ' runs and free mode is chosen.
         For i As Integer = 0 To g_License.LicenseCount - 1
-            If g_License.IsLicenseTransferred(g_License.ComputerHowManyActivation(i)) = False Then
+            If g_License.IsLicenseTransferred(g_License(i)) = False Then
                 HasNotTransferred = True
                 g_IsFreeVersion = False
             End If
@@ -128,9 +128,9 @@ Module Activation
     End Property
 
     Public Function DOActivation() As Boolean
-        g_const.CheckActivationForm = Nothing
-        g_const.CheckActivationForm = New XtraFrmCheckProductActivation
-        With g_const.CheckActivationForm
+        frmActivation = Nothing
+        frmActivation = New XtraFrmCheckProductActivation
+        With frmActivation
             .WindowState = FormWindowState.Normal
             .StartPosition = FormStartPosition.CenterScreen
             .BringToFront()
@@ -141,7 +141,7 @@ Module Activation
         Dim val As Integer
         ' Activation counts as successful only when the dialog asks for a refresh and
         ' VerifyProductActivation returns zero or more; a negative value is failure.
-        If g_const.CheckActivationForm.g_RefreshActivationStatus = True Then
+        If frmActivation.g_RefreshActivationStatus = True Then
             val = g_License.VerifyProductActivation
             If val < 0 Then
                 result = False
@@ -150,8 +150,8 @@ Module Activation
             End If
         End If
         ' Disposed only after its refresh flag has been read.
-        g_const.CheckActivationForm.Dispose()
-        g_const.CheckActivationForm = Nothing
+        frmActivation.Dispose()
+        frmActivation = Nothing
         Return result
     End Function
     Public Function DONewActivation() As Boolean

@@ -17,6 +17,34 @@ Module General
     Public frmActivation As XtraFrmCheckProductActivation = Nothing
     Public m_CompanyID As Integer = -1
 
+    ' Keys of the company file and labels of the activation e-mail. The company file is read back
+    ' with InStr in this order, so no key stands inside a key tested before it.
+    Public g_CompanyName As String = "Company Name"
+    Public g_Address1 As String = "Address Line 1"
+    Public g_Address2 As String = "Address Line 2"
+    Public g_Address3 As String = "Address Line 3"
+    Public g_Address4 As String = "Address Line 4"
+    Public g_COM_City As String = "City"
+    Public g_COM_State As String = "State"
+    Public g_PostalCode As String = "Postal Code"
+    Public g_Country As String = "Country Name"
+    Public g_ContactPerson As String = "Contact Person"
+    Public g_CountryCode As String = "Tel Country Code"
+    Public g_DefPhone As String = "Phone No"
+    Public g_FaxCountryCode As String = "Fax Country Code"
+    Public g_DefContact As String = "Position"
+    Public g_DefFax As String = "Fax No"
+    Public g_DefEmail As String = "Email"
+    Public g_CompanyURL As String = "Company URL"
+    Public g_OnlineActivationID As String = "Online Activation ID"
+    Public g_LongDateFormat As String = "dddd, dd MMMM yyyy HH:mm:ss"
+
+    ' Machine information types of clsLicenseManager.GetMachineInfo.
+    Public g_HardDrive As String = "HDD"
+    Public g_ProcessorID As String = "BIOS"
+
+    Public g_EncodeEvaluationModuleTag As String = "<EvalutionPeriod>"
+
 #End Region
 
 #Region " RSA Parameter "
@@ -299,6 +327,9 @@ Module General
                     objReturnStatus = True
                 End If
             Catch objPingException As PingException
+                objReturnStatus = False
+            Catch objResolveException As Net.Sockets.SocketException
+                ' Mono throws a failed name lookup as it is, where .NET wraps it in a PingException.
                 objReturnStatus = False
             End Try
 

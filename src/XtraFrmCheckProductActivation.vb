@@ -252,7 +252,7 @@ Public Class XtraFrmCheckProductActivation
                     End If
 
                     ' Verify the fourth and fifth character of the identification code corresponds to license count
-                    If Not IsValidLicenseCount(Activation.g_License.ConvertChartoInteger(sActivationCodeArr(1).Trim.Chars(3)) & sActivationCodeArr(1).Trim.Chars(4)) Then
+                    If Not IsInteger(Activation.g_License.ConvertChartoInteger(sActivationCodeArr(1).Trim.Chars(3)) & sActivationCodeArr(1).Trim.Chars(4)) Then
                         response = XtraMessageBox.Show(LookAndFeel, Msg_0078, Msg_Title_ERR, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                         If response = Windows.Forms.DialogResult.Yes Then
                             uctrlActivationCode.txtActivationCode.SelectAll()
@@ -711,7 +711,7 @@ Public Class XtraFrmCheckProductActivation
             strBody.Append(vbCrLf & vbCrLf & vbCrLf)
             strBody.Append("Date/Time: " & Format(Now, g_LongDateFormat))
             strBody.Append(vbCrLf & vbCrLf & vbCrLf)
-            Process.Start("mailto:" & Activation.g_strSenderEmailAddress & "?Subject=" & EncodeURL(Activation.g_strEmailSubject) & "&Attach=" & EncodeURL(strAttachmentName) & "&Body=" & EncodeURL(strBody.ToString) & "%0D%0A" & Activation.g_License.g_CompanyFileName)
+            Process.Start("mailto:" & Activation.g_strSenderEmailAddress & "?Subject=" & FixMailToString(Activation.g_strEmailSubject) & "&Attach=" & FixMailToString(strAttachmentName) & "&Body=" & FixMailToString(strBody.ToString) & "%0D%0A" & Activation.g_License.g_CompanyFileName)
             result = True
         Catch ex As Exception
             result = False
@@ -898,7 +898,7 @@ Public Class XtraFrmCheckProductActivation
             Me.pnlViewer.Controls.Clear()
             pnlViewer.Controls.Add(m_uctrlCompInfo)
 
-            If IsFreeVersion() Then
+            If g_IsFreeVersion Then
                 m_uctrlCompInfo.lblDesc.Text = "Welcome to lansaLor Trial Version. This Trial Version is free. In order to use the Trial Version, please enter the trial version activation code below:"
                 cmdPrint.Visible = False
                 cmdEmail.Visible = False
@@ -996,7 +996,7 @@ Public Class XtraFrmCheckProductActivation
                             ' Enable the Next button
                             cmdNext.Enabled = True
 
-                            If IsFreeVersion() Then
+                            If g_IsFreeVersion Then
                                 m_uctrlCompInfo.lblDesc.Text = "Validating the Trial Version Activation Code........."
                                 Me.Cursor = Cursors.WaitCursor
                                 picWait.Visible = True
@@ -1045,7 +1045,7 @@ Public Class XtraFrmCheckProductActivation
                         Exit Sub
                     Else
                         Me.Cursor = Cursors.WaitCursor
-                        If g_ActivationVerifier.VerifyInput() = False Then
+                        If VerifyInput() = False Then
                             Me.Cursor = Cursors.Default
                             Exit Sub
                         End If

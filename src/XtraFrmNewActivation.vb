@@ -141,7 +141,7 @@ Public Class XtraFrmNewActivation
             str.Append(vbCrLf)
             str.Append("[Date Generated]")
             str.Append(vbCrLf)
-            str.Append("DateStamp=" + Format(Now(), PayrollFunctions.DateTimeFormat))
+            str.Append("DateStamp=" + Format(Now(), g_datetimeconst))
             str.Append(vbCrLf + vbCrLf)
 
             Dim newdlg As SaveFileDialog = New SaveFileDialog()
@@ -181,7 +181,7 @@ Public Class XtraFrmNewActivation
                     Me.blnIsValidToActivation = True
                 Else
                     Dim blnIsNetConnected As Boolean = True
-                    If Not PayrollFunctions.IsNetConnected Then
+                    If Not IsInternetConnectionAvailable() Then
                         blnIsNetConnected = False
                     End If
                     If Not blnIsNetConnected Then
@@ -281,11 +281,11 @@ Public Class XtraFrmNewActivation
 
         'temporary variable.  I don't know with API why no Customer ID returned.
         If Activation.g_IsFreeVersion = True Then
-            PayrollFunctions.G_CUSTOMER_ID = -1
+            m_CompanyID = -1
         End If
 
         Dim blnIsInsertNewCust As Boolean = False
-        Dim intResultInertCust As Integer = eStoreCard.InsertCustomerRecordByProductSerial(txtProductSerialNo.Text, PayrollFunctions.G_CUSTOMER_ID)
+        Dim intResultInertCust As Integer = eStoreCard.InsertCustomerRecordByProductSerial(txtProductSerialNo.Text, m_CompanyID)
         If intResultInertCust < 0 Then
             DevExpress.XtraEditors.XtraMessageBox.Show(Me.LookAndFeel, My.Resources.Msg_0081 & vbNewLine & vbNewLine & My.Resources.Msg_Error_Code_Title & CType(intResultInertCust, String) & " " & My.Resources.Msg_Error_Code_Msg, My.Resources.Msg_Title_ERR, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -303,7 +303,7 @@ Public Class XtraFrmNewActivation
             intIdPart2 = CInt(strIdParts(1).Trim())
             strIdPart3 = strIdParts(2).Trim()
             strIdPart4 = strIdParts(3).Trim()
-            intCustomerID = PayrollFunctions.G_CUSTOMER_ID
+            intCustomerID = m_CompanyID
             txtIdentificationID.Text = CStr(intCustomerID) & "-" & CStr(intIdPart2) & "-" & strIdPart3 & "-" & strIdPart4
             GenerateActivationCodeForUser()
             If Not IsValidActivationCode(txtActivationCode.Text) Then
@@ -311,7 +311,7 @@ Public Class XtraFrmNewActivation
             End If
         End If
 
-        intResultInertCust = eStoreCard.SaveActivationCodeNew(txtActivationCode.Text.Trim(), txtIdentificationID.Text.Trim(), txtProductSerialNo.Text.Trim(), PayrollFunctions.G_CUSTOMER_ID, Activation.g_License(Activation.g_License.LicenseCount))
+        intResultInertCust = eStoreCard.SaveActivationCodeNew(txtActivationCode.Text.Trim(), txtIdentificationID.Text.Trim(), txtProductSerialNo.Text.Trim(), m_CompanyID, Activation.g_License(Activation.g_License.LicenseCount))
         If intResultInertCust < 0 Then
             Select Case intResultInertCust
                 Case -7
@@ -451,7 +451,7 @@ Public Class XtraFrmNewActivation
             Return blnResult
         End If
 
-        If Not PayrollFunctions.IsValidDate(CType(Activation.g_License.ConvertChartoInteger(objAcKey(1).Trim()(3)), String) & CType(objAcKey(1).Trim()(4), String)) Then
+        If Not IsInteger(CType(Activation.g_License.ConvertChartoInteger(objAcKey(1).Trim()(3)), String) & CType(objAcKey(1).Trim()(4), String)) Then
             Dim res As DialogResult
             res = DevExpress.XtraEditors.XtraMessageBox.Show(Me.LookAndFeel, My.Resources.Msg_0078, My.Resources.Msg_Title_ERR, MessageBoxButtons.OK, MessageBoxIcon.Error)
             blnResult = False

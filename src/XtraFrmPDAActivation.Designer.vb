@@ -63,7 +63,7 @@ Partial Class XtraFrmPDAActivation
         '
         'DefaultLookAndFeel1
         '
-        Me.DefaultLookAndFeel1.LookAndFeel.SkinName = Global.EzStockAcc.Utilities.g_strskinName
+        Me.DefaultLookAndFeel1.LookAndFeel.SkinName = Activation.g_strskinName
         '
         'WizardControlActivation
         '

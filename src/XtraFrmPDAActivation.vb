@@ -102,7 +102,7 @@ Public Class XtraFrmPDAActivation
             sbAuthen.Append(vbCrLf)
             sbAuthen.Append("Please submit this file to obtain your activation code.")
             sbAuthen.Append(vbCrLf)
-            sbAuthen.Append("Date: " + Format(Now, ActivationModule.g_DateFormat))
+            sbAuthen.Append("Date: " + Format(Now, Activation.g_dateformat))
             sbAuthen.Append(vbCrLf)
 
             Dim SafeFileDialog As New System.Windows.Forms.SaveFileDialog
@@ -137,7 +137,7 @@ Public Class XtraFrmPDAActivation
                 Else
                     'the WebService Test
                     Dim bIsConnected As Boolean = True
-                    If (Not ActivationModule.g_WebServiceTesting()) Then bIsConnected = False
+                    If (Not IsInternetConnectionAvailable()) Then bIsConnected = False
 
                     If (Not bIsConnected) Then
                         Dim strResult As DialogResult = XtraMessageBox.Show(LookAndFeel, "Unable to access (Step 1: Submit Identification ID) to get this workstation's identification ID, recommended to proceed with Activation Page directly (Step 2: Activation Information)", My.Resources.Msg_Title_INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -203,16 +203,16 @@ Public Class XtraFrmPDAActivation
         Dim strActivationCode As String = txtActivationCode.Text.Trim()
 
         If (Activation.g_IsFreeVersion) Then
-            ActivationModule.m_LicenseCustomerID = -1
+            m_CompanyID = -1
         End If
 
         Dim blnAlreadyActived As Boolean = False
-        Dim iRet As Integer = objAct.InsertCustomerRecordByProductSerial(txtProductSerialNo.Text, ActivationModule.m_LicenseCustomerID)
+        Dim iRet As Integer = objAct.InsertCustomerRecordByProductSerial(txtProductSerialNo.Text, m_CompanyID)
         If (iRet < 0) Then
             XtraMessageBox.Show(LookAndFeel, My.Resources.Msg_0081 & vbCrLf + "Error Code: " + CStr(iRet) & vbCrLf + "Service Unavailable, please try again ", My.Resources.Msg_Title_ERR, MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Return -1
         End If
-        iRet = objAct.SavePDAActivationCode(txtActivationCode.Text.Trim, txtIdentificationID.Text.Trim(), txtProductSerialNo.Text.Trim(), ActivationModule.m_LicenseCustomerID, ActivationModule.m_LicenseCustomerID)
+        iRet = objAct.SavePDAActivationCode(txtActivationCode.Text.Trim, txtIdentificationID.Text.Trim(), txtProductSerialNo.Text.Trim(), m_CompanyID, m_CompanyID)
         If (iRet < 0) Then
             Select Case iRet
                 Case -7

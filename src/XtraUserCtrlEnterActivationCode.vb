@@ -15,7 +15,7 @@ Public Class XtraUserCtrlEnterActivationCode
         ' enables Next.
         If e.KeyChar = Chr(13) Then
             If txtActivationCode.Text.Trim <> String.Empty Then
-                frmLicensing.cmdNext.Focus()
+                frmActivation.cmdNext.Focus()
             End If
         End If
     End Sub
@@ -28,9 +28,9 @@ Public Class XtraUserCtrlEnterActivationCode
         ' Whitespace-only input counts as empty, so Next stays disabled until a non-blank
         ' character is typed.
         If txtActivationCode.Text.Trim <> String.Empty Then
-            frmLicensing.cmdNext.Enabled = True
+            frmActivation.cmdNext.Enabled = True
         Else
-            frmLicensing.cmdNext.Enabled = False
+            frmActivation.cmdNext.Enabled = False
         End If
     End Sub
 

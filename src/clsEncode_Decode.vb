@@ -87,7 +87,6 @@ Public Class clsEncode_Decode
                 If sChar = "$" Then 'ignore encoding $ sign
                     DeCodedString = DeCodedString + sChar
                 Else
-                    If sChar = "Z" Then sChar = "9"
                     DeCodedString = DeCodedString + DecodeChar(sChar, iPosCode)
                 End If
 

@@ -72,11 +72,20 @@ Public Class clsLicenseManager
     Public g_TrialVersionActivationCode As String = "Chronos During Trial Version 30 days" & Format(Today, "yyyy-MM-dd")
     Public g_DefaultHardDrive As String = "DEFAULT"
     Public g_DefaultProcessorID As String = "DEFAULT"
+
+    'Counter file tags, as CreateCounterFiles writes them
+    Public g_EncodeExpirationDateTag As String = "<ExpiredDate2>"
+    Public g_EncodeExpirationDateEndTag As String = "</ExpiredDate2>"
+    Public g_EncodeCurrentUsage As String = "<CurrentDateTime>"
+    Public g_EncodeLastCurrUsageEndTag As String = "</CurrentDateTime>"
+    Public g_EncodeFirstActivationDate As String = "<InstalledDate>"
+    Public g_EncodeFirstActEndTag As String = "</InstalledDate>"
+    Public g_EncodeLastActivationDate As String = "<UpdateDate>"
     Private bIsSubscription As Boolean = False
 
     Private bIsStandardVersion As Boolean = False
 
-    Private dtCurrentDateTime As DateTime = CDate(Format(Today, LicenseCrypto.DateFormat))
+    Private dtCurrentDateTime As DateTime = CDate(Format(Today, g_dateconst))
 
     'Log transfer information
     Public LicenseTransferred As Boolean = False
@@ -397,7 +406,7 @@ Public Class clsLicenseManager
 
             Using reader As New StreamReader(g_PackageModuleFile)
                 Do
-                    line = LicenseCrypto.DecryptLine(reader.ReadLine())
+                    line = DecryptRSA(reader.ReadLine())
                     If InStr(line, "PACKAGE") Then
                         Dim packageArr() As String = line.Split(New Char() {"="c})
                         If packageArr.Length > 1 Then
@@ -456,10 +465,11 @@ Public Class clsLicenseManager
             If My.Computer.FileSystem.FileExists(g_PackageModuleFile) Then
                 My.Computer.FileSystem.DeleteFile(g_PackageModuleFile)
             End If
+            If Not Directory.Exists(g_PackageModuleFolder) Then Directory.CreateDirectory(g_PackageModuleFolder)
             Dim writer As StreamWriter
             Dim sb As New StringBuilder
             writer = New StreamWriter(g_PackageModuleFile)
-            sb.Append(LicenseCrypto.EncryptLine("" & ModuleCode))
+            sb.Append(EncryptRSA("" & ModuleCode))
             writer.WriteLine(sb.ToString)
             writer.Close()
             CreatePackageModuleFiles = True
@@ -511,7 +521,7 @@ Public Class clsLicenseManager
                     Dim moduleArr() As String
                     Dim activateArr() As String
                     Do
-                        str = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                        str = DecryptRSA(objStreamReader.ReadLine())
                         If InStr(str, "Type") Then
                             arr = str.Split(New Char() {"="c})
                             If arr.Length > 1 Then
@@ -591,7 +601,7 @@ Public Class clsLicenseManager
                         ElseIf InStr(str, "ExpiredDate2") Then
                             ExpiredArr = str.Split(New Char() {"="c})
                             If ExpiredArr.Length > 1 Then
-                                dtExpiredDate = CDate(Format(CDate(ExpiredArr(1).Trim()), LicenseCrypto.DateFormat))
+                                dtExpiredDate = CDate(Format(CDate(ExpiredArr(1).Trim()), g_dateconst))
                             End If
                         ElseIf InStr(str, "ActivateModule") Then
                             activateArr = str.Split(New Char() {"="c})
@@ -656,7 +666,7 @@ OtherFiles:
                     Dim _str As String
 
                     Do
-                        str = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                        str = DecryptRSA(objStreamReader.ReadLine())
                         If InStr(str, "Type") Then
                             arr = str.Split(New Char() {"="c})
                             If arr.Length > 1 Then
@@ -716,7 +726,7 @@ OtherFiles:
                         ElseIf InStr(str, "ExpiredDate2") Then
                             ExpiredArr = str.Split(New Char() {"="c})
                             If ExpiredArr.Length > 1 Then
-                                dtExpiredDate = CDate(Format(CDate(ExpiredArr(1).Trim()), LicenseCrypto.DateFormat))
+                                dtExpiredDate = CDate(Format(CDate(ExpiredArr(1).Trim()), g_dateconst))
                             End If
                         ElseIf InStr(str, "ActivateModule") Then
                             arrText = str.Split(New Char() {"="c})
@@ -813,7 +823,7 @@ OtherFiles:
                 Dim arr7() As String
 
                 Do
-                    str = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                    str = DecryptRSA(objStreamReader.ReadLine())
 
                     If InStr(str, "InstalledDate") Then
                         arr = str.Split(New Char() {"="c})
@@ -932,36 +942,36 @@ OtherFiles:
             If Not Directory.Exists(g_licenseFileFolder) Then Directory.CreateDirectory(g_licenseFileFolder)
             Dim sb As New StringBuilder
             Dim writer As New StreamWriter(filename)
-            sb.Append(LicenseCrypto.EncryptLine("" & OrderCode.Trim))
+            sb.Append(EncryptRSA("" & OrderCode.Trim))
             sb.Append("</OrderCode>")
-            sb.Append(LicenseCrypto.EncryptLine("" & ConvertChartoInteger(arr(0).Trim.Chars(0)) & CStr(arr(0).Trim.Chars(1)) & ConvertSpecifiedChartoInteger(arr(0).Trim.Chars(2)) & ConvertIDChartoInteger(arr(0).Trim.Chars(3)) & CStr(arr(0).Trim.Chars(4)) & CStr(arr(0).Trim.Chars(5))))
+            sb.Append(EncryptRSA("" & ConvertChartoInteger(arr(0).Trim.Chars(0)) & CStr(arr(0).Trim.Chars(1)) & ConvertSpecifiedChartoInteger(arr(0).Trim.Chars(2)) & ConvertIDChartoInteger(arr(0).Trim.Chars(3)) & CStr(arr(0).Trim.Chars(4)) & CStr(arr(0).Trim.Chars(5))))
             sb.Append("</ProductID>")
 
-            sb.Append(LicenseCrypto.EncryptLine("" & ConvertIntegerToChar(Val(arr(1).Trim.Chars(0))) & CStr(arr(2).Trim.Chars(0))))
+            sb.Append(EncryptRSA("" & ConvertIntegerToChar(Val(arr(1).Trim.Chars(0))) & CStr(arr(2).Trim.Chars(0))))
             sb.Append("</LicenseType>")
 
             strLicenseType = ConvertIntegerToChar(Val(arr(1).Trim.Chars(0))) & CStr(arr(2).Trim.Chars(0))
 
-            sb.Append(LicenseCrypto.EncryptLine("" & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(1))) & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(2)))))
+            sb.Append(EncryptRSA("" & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(1))) & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(2)))))
             sb.Append("</ActivateModule>")
 
-            sb.Append(LicenseCrypto.EncryptLine("" & CStr(ConvertChartoInteger(arr(1).Trim.Chars(3))) & CStr(arr(1).Trim.Chars(4))))
+            sb.Append(EncryptRSA("" & CStr(ConvertChartoInteger(arr(1).Trim.Chars(3))) & CStr(arr(1).Trim.Chars(4))))
             sb.Append("</EvalutionPeriod>")
-            sb.Append(LicenseCrypto.EncryptLine("" & arr(2).Trim.Substring(1, 7) & arr(4).Trim))
+            sb.Append(EncryptRSA("" & arr(2).Trim.Substring(1, 7) & arr(4).Trim))
             sb.Append("</ProcessorID>")
-            sb.Append(LicenseCrypto.EncryptLine("" & arr(3).Trim))
+            sb.Append(EncryptRSA("" & arr(3).Trim))
             sb.Append("</HardDriveSrNo>")
-            sb.Append(LicenseCrypto.EncryptLine("" & arr(5).Trim))
+            sb.Append(EncryptRSA("" & arr(5).Trim))
             sb.Append("</InstalledID>")
 
             expiredDate = New Date(CInt("" & arr(6).Substring(0, 2)), CInt(arr(6).Substring(2, 2)), CInt(arr(6).Substring(4, 2)))
-            sb.Append(LicenseCrypto.EncryptLine("" & Format(expiredDate, LicenseCrypto.DateFormat)))
+            sb.Append(EncryptRSA("" & Format(expiredDate, g_dateconst)))
             sb.Append("</ExpiredDate2>")
 
-            dtExpiredDate = CDate(Format(expiredDate, LicenseCrypto.DateFormat))
+            dtExpiredDate = CDate(Format(expiredDate, g_dateconst))
 
             If arr.Length > 7 Then
-                sb.Append(LicenseCrypto.EncryptLine("" & arr(7).Trim))
+                sb.Append(EncryptRSA("" & arr(7).Trim))
                 sb.Append("</Serial>")
             End If
 
@@ -1036,59 +1046,59 @@ OtherFiles:
 
             Dim sb As New StringBuilder
             Dim writer As New StreamWriter(fileName)
-            sb.Append(LicenseCrypto.EncryptLine(""))
+            sb.Append(EncryptRSA(""))
             sb.Append("</TrialCode>")
 
             Dim arr() As String = trialCode.Split(New Char() {"-"c})
 
-            sb.Append(LicenseCrypto.EncryptLine("" & ConvertCharToInteger2(arr(0).Trim.Chars(0)) & CStr(arr(0).Trim.Chars(1)) & ConvertSpecifiedChartoInteger(arr(0).Trim.Chars(2)) & ConvertIDChartoInteger(arr(0).Trim.Chars(3)) & CStr(arr(0).Trim.Chars(4)) & CStr(arr(0).Trim.Chars(5))))
+            sb.Append(EncryptRSA("" & ConvertCharToInteger2(arr(0).Trim.Chars(0)) & CStr(arr(0).Trim.Chars(1)) & ConvertSpecifiedChartoInteger(arr(0).Trim.Chars(2)) & ConvertIDChartoInteger(arr(0).Trim.Chars(3)) & CStr(arr(0).Trim.Chars(4)) & CStr(arr(0).Trim.Chars(5))))
             sb.Append("")
-            sb.Append(LicenseCrypto.EncryptLine("" & licenseType))
+            sb.Append(EncryptRSA("" & licenseType))
             sb.Append("</LicenseType>")
             strLicenseType = CStr(ConvertIntegerToChar2(Val(arr(1).Trim.Chars(0)))) & CStr(arr(2).Trim.Chars(0))
 
-            sb.Append(LicenseCrypto.EncryptLine("" & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(1))) & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(2)))))
+            sb.Append(EncryptRSA("" & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(1))) & CStr(ConvertIDChartoInteger(arr(1).Trim.Chars(2)))))
             sb.Append("</ActivateModule>")
 
-            sb.Append(LicenseCrypto.EncryptLine("" & CStr(ConvertCharToInteger2(arr(1).Trim.Chars(3))) & CStr(arr(1).Trim.Chars(4))))
+            sb.Append(EncryptRSA("" & CStr(ConvertCharToInteger2(arr(1).Trim.Chars(3))) & CStr(arr(1).Trim.Chars(4))))
             sb.Append("</EvalutionPeriod>")
-            sb.Append(LicenseCrypto.EncryptLine("" & arr(2).Trim.Substring(1, 7) & arr(4).Trim))
+            sb.Append(EncryptRSA("" & arr(2).Trim.Substring(1, 7) & arr(4).Trim))
             sb.Append("</ProcessorID>")
-            sb.Append(LicenseCrypto.EncryptLine("" & arr(3).Trim))
+            sb.Append(EncryptRSA("" & arr(3).Trim))
             sb.Append("</HardDriveSrNo>")
-            sb.Append(LicenseCrypto.EncryptLine("" & arr(5).Trim))
+            sb.Append(EncryptRSA("" & arr(5).Trim))
             sb.Append("</InstalledID>")
 
             Dim tempClass As New clsEncode_Decode
             arr(6) = tempClass.Decode(arr(6))
 
             Dim expirdDate2 As Date = New Date(CInt("" & arr(6).Substring(0, 2)), CInt(arr(6).Substring(2, 2)), CInt(arr(6).Substring(4, 2)))
-            sb.Append(LicenseCrypto.EncryptLine("" & Format(expirdDate2, LicenseCrypto.DateFormat)))
+            sb.Append(EncryptRSA("" & Format(expirdDate2, g_dateconst)))
             sb.Append("</ExpiredDate2>")
 
-            dtExpiredDate = CDate(Format(expirdDate2, LicenseCrypto.DateFormat))
+            dtExpiredDate = CDate(Format(expirdDate2, g_dateconst))
 
             If arr.Length > 7 Then
-                sb.Append(LicenseCrypto.EncryptLine(""))
+                sb.Append(EncryptRSA(""))
                 sb.Append("</Serial>")
             End If
 
-            sb.Append(LicenseCrypto.EncryptLine("" & installDate.ToString))
+            sb.Append(EncryptRSA("" & installDate.ToString))
             sb.Append("</InstalledDate>")
 
             If IsExtend Then
-                sb.Append(LicenseCrypto.EncryptLine("" & installDate.ToString))
+                sb.Append(EncryptRSA("" & installDate.ToString))
                 sb.Append("</ExtendDate2>")
             Else
-                sb.Append(LicenseCrypto.EncryptLine(""))
+                sb.Append(EncryptRSA(""))
                 sb.Append("</ExtendDate2>")
             End If
 
 
-            sb.Append(LicenseCrypto.EncryptLine("" & expiredDate.ToString))
+            sb.Append(EncryptRSA("" & expiredDate.ToString))
             sb.Append("</ExpiredDate2>")
 
-            sb.Append(LicenseCrypto.EncryptLine("</SubscriptionPeriodDate2>"))
+            sb.Append(EncryptRSA("</SubscriptionPeriodDate2>"))
 
             writer.WriteLine(sb.ToString)
             writer.Close()
@@ -1309,26 +1319,26 @@ OtherFiles:
             If Not Directory.Exists(g_CounterFileFolder) Then Directory.CreateDirectory(g_CounterFileFolder)
             Dim writer As StreamWriter
             Dim sb As New StringBuilder
-            sb.Append(LicenseCrypto.EncryptLine("" & Format(dtExpiredDate, LicenseCrypto.DateFormat)))
+            sb.Append(EncryptRSA("" & Format(dtExpiredDate, g_dateconst)))
             sb.Append("</CurrentDateTime>")
-            sb.Append(LicenseCrypto.EncryptLine("" & Format(dtExpiredDate, LicenseCrypto.DateFormat)))
+            sb.Append(EncryptRSA("" & Format(dtExpiredDate, g_dateconst)))
             sb.Append("</ExtendDate2 >")
             If strLicenseType = "" Then
-                sb.Append(LicenseCrypto.EncryptLine("" & Format(dtExpiredDate.AddMonths(iEvalutionPeriod), LicenseCrypto.DateFormat)))
+                sb.Append(EncryptRSA("" & Format(dtExpiredDate.AddMonths(iEvalutionPeriod), g_dateconst)))
                 sb.Append("</ExpiredDate2>")
             Else
-                sb.Append(LicenseCrypto.EncryptLine("" & Format(dtExpiredDate.AddDays(iEvalutionPeriod), LicenseCrypto.DateFormat)))
+                sb.Append(EncryptRSA("" & Format(dtExpiredDate.AddDays(iEvalutionPeriod), g_dateconst)))
                 sb.Append("</ExpiredDate2>")
             End If
-            sb.Append(LicenseCrypto.EncryptLine("" & Format(GetCurrentDate(), LicenseCrypto.DateFormat)))
+            sb.Append(EncryptRSA("" & Format(GetCurrentDate(), g_dateconst)))
             sb.Append("</ExtendDate2>")
-            sb.Append(LicenseCrypto.EncryptLine(""))
+            sb.Append(EncryptRSA(""))
             sb.Append("</InstalledDate>")
-            sb.Append(LicenseCrypto.EncryptLine(""))
+            sb.Append(EncryptRSA(""))
             sb.Append("</ActivateReminderCurrentCount>")
-            sb.Append(LicenseCrypto.EncryptLine(""))
+            sb.Append(EncryptRSA(""))
             sb.Append("</NormalizeMessageCurrentCount>")
-            sb.Append(LicenseCrypto.EncryptLine("</UpdateDate>"))
+            sb.Append(EncryptRSA("</UpdateDate>"))
 
             writer = New StreamWriter(g_CounterFileName)
             writer.WriteLine(sb.ToString)
@@ -1365,44 +1375,44 @@ OtherFiles:
                 End If
                 Using objStreamReader As New StreamReader(filename)
                     Do
-                        data = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                        data = DecryptRSA(objStreamReader.ReadLine())
                         If FieldName = "ProductID" Then
                             If InStr(data, "ProductID") Then
                                 Dim productIdArr() As String = data.Split(New Char() {"="c})
 
                                 If productIdArr.Length > 1 Then
-                                    sb.Append(LicenseCrypto.EncryptLine("" & value))
+                                    sb.Append(EncryptRSA("" & value))
                                     iProductID = CType(value, Integer)
                                 End If
 
                             Else
-                                sb.Append(LicenseCrypto.EncryptLine(data))
+                                sb.Append(EncryptRSA(data))
                             End If
 
                         ElseIf FieldName = "EvalutionCurrentCount" Then
                             If InStr(data, "EvalutionCurrentCount") Then
                                 Dim ecc As String() = data.Split(New Char() {"="c})
                                 If ecc.Length > 1 Then
-                                    sb.Append(LicenseCrypto.EncryptLine("" & value))
+                                    sb.Append(EncryptRSA("" & value))
                                     iEvalutionPeriod = CType(value, Integer)
                                 End If
 
                             Else
-                                sb.Append(LicenseCrypto.EncryptLine(data))
+                                sb.Append(EncryptRSA(data))
                             End If
                         ElseIf FieldName = "ExpiredDate" Then
                             If InStr(data, "ExpiredDate") Then
                                 Dim arr_expiredDate() As String = data.Split(New Char() {"="c})
                                 If arr_expiredDate.Length > 1 Then
-                                    sb.Append(LicenseCrypto.EncryptLine("" & Format(CDate(value), LicenseCrypto.DateFormat)))
-                                    dtExpiredDate = CDate(Format(CDate(value), LicenseCrypto.DateFormat))
+                                    sb.Append(EncryptRSA("" & Format(CDate(value), g_dateconst)))
+                                    dtExpiredDate = CDate(Format(CDate(value), g_dateconst))
                                 End If
                             Else
-                                sb.Append(LicenseCrypto.EncryptLine(data))
+                                sb.Append(EncryptRSA(data))
                             End If
                         Else
 
-                            sb.Append(LicenseCrypto.EncryptLine(data))
+                            sb.Append(EncryptRSA(data))
                         End If
                         sb.Append("")
                     Loop While (data IsNot Nothing) AndAlso data.Trim <> String.Empty
@@ -1442,20 +1452,20 @@ OtherFiles:
                 If File.Exists(filename) Then
                     Using objStreamReader As New StreamReader(filename)
                         Do
-                            data = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                            data = DecryptRSA(objStreamReader.ReadLine())
                             If InStr(data, "SubscriptionPeriodDate2") Then
                                 UpdateCounterFileForSubscription = True
                                 Exit Function
                             End If
 
-                            sb.Append(LicenseCrypto.EncryptLine(data))
+                            sb.Append(EncryptRSA(data))
                             sb.Append("")
                         Loop While (data IsNot Nothing) AndAlso data.Trim <> String.Empty
 
 
                         dtRenewDate = dtExpiredDate 'set subscription renew date to license expired date
-                        sb.Append(LicenseCrypto.EncryptLine("" & Format(dtRenewDate, LicenseCrypto.DateFormat)))
-                        sb.Append(LicenseCrypto.EncryptLine(data))
+                        sb.Append(EncryptRSA("" & Format(dtRenewDate, g_dateconst)))
+                        sb.Append(EncryptRSA(data))
                         sb.Append("")
 
                         objStreamReader.Close()
@@ -1488,7 +1498,7 @@ OtherFiles:
         If File.Exists(filename) Then
             Using objStreamReader As New StreamReader(filename)
                 Do
-                    data = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                    data = DecryptRSA(objStreamReader.ReadLine())
                     If InStr(data, "SubscriptionPeriodDate2") Then
                         IsSubscriptionUpdateCounterFile = True
                         Exit Do
@@ -1512,10 +1522,10 @@ OtherFiles:
                 Using objStreamReader As New StreamReader(g_TransferFileName)
                     Dim data As String
                     Do
-                        data = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                        data = DecryptRSA(objStreamReader.ReadLine())
                         If Not (data Is Nothing) Then
                             If data.Trim <> String.Empty Then
-                                strUpdateTransferFile.Append(LicenseCrypto.EncryptLine(data))
+                                strUpdateTransferFile.Append(EncryptRSA(data))
                                 strUpdateTransferFile.Append("")
                             End If
                         End If
@@ -1530,7 +1540,7 @@ OtherFiles:
 
             End If
 
-            strUpdateTransferFile.Append(LicenseCrypto.EncryptLine(LicenseID))
+            strUpdateTransferFile.Append(EncryptRSA(LicenseID))
             strUpdateTransferFile.Append("")
             Dim writer As StreamWriter
             writer = New StreamWriter(g_TransferFileName)
@@ -1549,7 +1559,7 @@ OtherFiles:
             Using objStreamReader As New StreamReader(g_TransferFileName)
                 Dim data As String
                 Do
-                    data = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                    data = DecryptRSA(objStreamReader.ReadLine())
                     If data.Trim = CStr(LicenseID) Then
                         Return True
                     End If
@@ -1577,7 +1587,7 @@ OtherFiles:
 
             Using objStreamReader As New StreamReader(licenseFileName)
                 Do
-                    data = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                    data = DecryptRSA(objStreamReader.ReadLine())
                     If InStr(data, "") Then
                         arr = data.Split(New Char() {"="c})
                         If arr.Length > 1 Then
@@ -1801,7 +1811,7 @@ OtherFiles:
             Return iRetVal
         End If
 
-        If Not g_License.UpdateCounterFile("CurrentDate2", Format(GetCurrentDate(), LicenseCrypto.DateFormat)) Then
+        If Not g_License.UpdateCounterFile("CurrentDate2", Format(GetCurrentDate(), g_dateconst)) Then
             iRetVal = -8
 
             Return iRetVal
@@ -1958,9 +1968,9 @@ OtherFiles:
             If type = "BIOS" Then
                 Dim processor As ManagementObject = New ManagementObject("win32_processor.deviceid=""cpu0""")
                 processor.Get()
-                strSerial = processor("").ToString
-            ElseIf type = "" Then
-                Dim disks As New ManagementClass("") ' selecting the physical disks connnected to the system.  
+                strSerial = processor("ProcessorId").ToString
+            ElseIf type = "HDD" Then
+                Dim disks As New ManagementClass("Win32_PhysicalMedia") ' selecting the physical disks connnected to the system.  
                 Dim moc As ManagementObjectCollection = disks.GetInstances
                 For Each disk As ManagementObject In moc
                     If strSerial = String.Empty Then
@@ -2043,7 +2053,7 @@ OtherFiles:
             Using objStreamReader As New StreamReader(g_licenseFileName)
                 Dim arr() As String
                 Do
-                    line = LicenseCrypto.DecryptLine(objStreamReader.ReadLine())
+                    line = DecryptRSA(objStreamReader.ReadLine())
                     If InStr(line, "Module") Then
                         arr = line.Split(New Char() {"="c})
                         If arr.Length > 1 Then
@@ -2141,7 +2151,7 @@ OtherFiles:
         e.Graphics.DrawString("Chronos lansaLor" & vbCrLf & "Activation Page", g_PrintSetup.g_Font, Brushes.Black, xLeft, e.MarginBounds.Top - 10)
 
         y = yTop + (line * 1) * g_PrintSetup.g_Font.GetHeight(e.Graphics)
-        e.Graphics.DrawString("Date: " & Format(Now, LicenseCrypto.PrintDateFormat), g_PrintSetup.g_Font, Brushes.Black, e.MarginBounds.Right - 250, e.MarginBounds.Top - 10)
+        e.Graphics.DrawString("Date: " & Format(Now, g_datetimeconst), g_PrintSetup.g_Font, Brushes.Black, e.MarginBounds.Right - 250, e.MarginBounds.Top - 10)
 
         y = yTop + (line * 1) * g_PrintSetup.g_Font.GetHeight(e.Graphics)
         e.Graphics.DrawString("License(s) Activation", font, Brushes.Black, xLeft, y)

@@ -55,7 +55,7 @@ Public Class clsfrmReactivate
 
         ' Without a connection, the online serial check is skipped and the user must type an
         ' offline activation code.
-        If Not InternetAvailable() Then
+        If Not IsInternetConnectionAvailable() Then
             bHasInternetConnection = False
         End If
 
@@ -79,7 +79,7 @@ Public Class clsfrmReactivate
                 strActivationCode = objActivate.GetActivatedActivationCode(strMachineName, strProcessorID, strProductSerial)
 
                 If strActivationCode.Trim() = String.Empty Then
-                    DevExpress.XtraEditors.XtraMessageBox.Show(LookAndFeel, ResourceLoader.GetString2("Msg_0006_WEB"), My.Resources.Resources.Msg_Title_Alert, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                    DevExpress.XtraEditors.XtraMessageBox.Show(LookAndFeel, My.Resources.Resources.Msg_0006_WEB, My.Resources.Resources.Msg_Title_Alert, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                     Return -1
                 End If
 
@@ -102,7 +102,7 @@ Public Class clsfrmReactivate
                 ' later step fails.
                 Activation.CreatePackageModuleFile(Activation.ActivateModule)
             Else
-                DevExpress.XtraEditors.XtraMessageBox.Show(LookAndFeel, ResourceLoader.GetString2("Msg_0034_WEB"), My.Resources.Resources.Msg_Title_Alert, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                DevExpress.XtraEditors.XtraMessageBox.Show(LookAndFeel, My.Resources.Resources.Msg_0034_WEB, My.Resources.Resources.Msg_Title_Alert, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                 Return -1
             End If
         Else
@@ -149,10 +149,10 @@ Public Class clsfrmReactivate
             End If
 
             ' Declared as Object, so these calls are late-bound. The license counts as verified
-            ' only when IsLicenseVerified equals 1.
+            ' only when VerifiedLicenseResult equals 1.
             Dim objLicMgr As Object = New clsLicenseManager(Activation.g_PublisherName, Activation.g_ApplicationName)
-            objLicMgr.VerifyLicense()
-            If objLicMgr.IsLicenseVerified = 1 Then
+            objLicMgr.VerifyLicenseKey()
+            If objLicMgr.VerifiedLicenseResult = 1 Then
                 Return iReturn
             Else
                 DevExpress.XtraEditors.XtraMessageBox.Show(LookAndFeel, My.Resources.Resources.Msg_0081 & vbCrLf & "" & vbCrLf & My.Resources.Resources.Msg_COM_ERROR_CODE & vbCrLf & vbTab & CStr(Activation.g_License.VerifiedLicenseResult) & vbCrLf, My.Resources.Resources.Msg_Title_ERR, MessageBoxButtons.OK, MessageBoxIcon.Stop)

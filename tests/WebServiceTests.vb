@@ -1,0 +1,12 @@
+Public Class WebServiceTests
+
+    <Fact>
+    Public Sub ClientReachesTheLicenceServerAtTheSettingsUrlAndIsRefused()
+        Dim client As New Chronos.LansaLor.Licensing.eStockOnlineActivation.Activation()
+        Assert.Equal(Chronos.LansaLor.Licensing.My.MySettings.Default.clsActivationManager_com_lansalor_www_Activation, client.Url)
+        Assert.True(client.UserAuthentication("user@example.com", "secret", "ORDER") < 0)
+        Assert.True(CInt(client.IsValidProductSerialNumber("A-12345")) < 0)
+        Assert.Null(client.GetMemberRecord("user@example.com", "secret"))
+    End Sub
+
+End Class
