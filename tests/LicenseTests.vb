@@ -34,10 +34,10 @@ Public Class LicenseTests
 
     <Fact>
     Public Sub IdentificationCodeHoldsInstalledIdProductIdAndMachineIds()
-        Dim shown As New List(Of String)
         Dim id As String = Nothing
-        Ui.Run(Sub() id = GetIdentificationID(), Sub() shown.AddRange(Ui.OpenForms().Select(Function(form) form.Text)))
-        Assert.Empty(shown)
+        ' A failed WMI read would show an error box, which Run closes and reports.
+        Assert.Empty(Ui.Run(Sub() id = GetIdentificationID(), Sub()
+                                                                End Sub))
         Dim parts As String() = id.Split(":"c)
         Assert.Equal({"0", "21", "BIOS ID", "HDD ID"}, {parts(0), parts(1), parts(2), parts(4)})
         Assert.NotEmpty(parts(3))

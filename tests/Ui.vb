@@ -7,30 +7,42 @@ Imports DevExpress.XtraEditors
 ''' Drives the library's dialogs as their user does. Run calls the entry point on the test's thread,
 ''' where it shows its dialog modally, and plays the script on a second thread: the script waits for
 ''' each window, then types, clicks and answers the message boxes through the dialog's own message
-''' loop. Whatever the script leaves open is closed, so no test waits on a window.
+''' loop. Whatever is still open when the script ends is closed, so no test waits on a window.
 ''' </summary>
 Friend Module Ui
 
     Private ReadOnly Patience As TimeSpan = TimeSpan.FromSeconds(40)
 
-    Public Sub Run(ByVal entryPoint As Action, ByVal script As Action)
+    ''' <returns>The captions of the windows still open when the script ended, which Run closed.</returns>
+    Public Function Run(ByVal entryPoint As Action, ByVal script As Action) As List(Of String)
         Dim failure As Exception = Nothing
-        Dim player As New Thread(Sub()
-                                     Try
-                                         script()
-                                     Catch ex As Exception
-                                         failure = ex
-                                     End Try
-                                     For Each form As Form In OpenForms()
-                                         form.BeginInvoke(New Action(AddressOf form.Dispose))
-                                     Next
-                                 End Sub)
-        player.IsBackground = True
-        player.Start()
-        entryPoint()
-        player.Join()
+        Dim leftOpen As New List(Of Form)
+        Using finished As New ManualResetEvent(False)
+            Dim player As New Thread(Sub()
+                                         Try
+                                             script()
+                                         Catch ex As Exception
+                                             failure = ex
+                                         End Try
+                                         Do Until finished.WaitOne(100)
+                                             For Each form As Form In OpenForms().Except(leftOpen).ToList()
+                                                 leftOpen.Add(form)
+                                                 form.BeginInvoke(New Action(AddressOf form.Dispose))
+                                             Next
+                                         Loop
+                                     End Sub)
+            player.IsBackground = True
+            player.Start()
+            Try
+                entryPoint()
+            Finally
+                finished.Set()
+                player.Join()
+            End Try
+        End Using
         If failure IsNot Nothing Then Throw New Exception("UI script: " & failure.Message, failure)
-    End Sub
+        Return leftOpen.Select(Function(form) form.Text).ToList()
+    End Function
 
     Public Function OpenForms() As List(Of Form)
         Try
@@ -54,6 +66,10 @@ Friend Module Ui
         Return WaitUntil(Function() OpenForms().OfType(Of T)().LastOrDefault())
     End Function
 
+    Public Function IsMessageShown() As Boolean
+        Return OpenForms().Any(Function(form) form.GetType() Is GetType(XtraForm))
+    End Function
+
     ''' <summary>Waits for a message box (the stand-in's XtraMessageBox), presses the given answer and returns the box's text.</summary>
     Public Function Answer(ByVal response As DialogResult) As String
         Dim box As Form = WaitUntil(Function() OpenForms().LastOrDefault(Function(form) form.GetType() Is GetType(XtraForm)))
@@ -67,12 +83,30 @@ Friend Module Ui
         Return Answer(DialogResult.OK)
     End Function
 
+    ''' <summary>Answers a prompt (VB's InputBox): types the text and presses OK.</summary>
+    Public Sub Prompt(ByVal text As String)
+        Dim box As Form = WaitUntil(Function() OpenForms().LastOrDefault(Function(form) form.GetType() Is GetType(Form) AndAlso form.Controls.OfType(Of TextBox)().Any()))
+        Type(OnUi(box, Function() box.Controls.OfType(Of TextBox)().First()), text)
+        Click(OnUi(box, Function() CType(box.AcceptButton, Button)))
+    End Sub
+
+    ''' <summary>Answers Mono's save dialog, which the code opens with the machine's name as file name.</summary>
+    Public Sub SaveAs(ByVal fileName As String)
+        Dim dialog As Form = WaitUntil(Function() OpenForms().LastOrDefault(Function(form) form.GetType().Name = "DialogForm"))
+        Type(OnUi(dialog, Function() Descendants(dialog).OfType(Of ComboBox)().First(Function(box) box.Text = Environment.MachineName)), fileName)
+        Click(OnUi(dialog, Function() CType(dialog.AcceptButton, Button)))
+    End Sub
+
     Public Function OnUi(Of T)(ByVal control As Control, ByVal read As Func(Of T)) As T
         Return CType(control.Invoke(read), T)
     End Function
 
+    Public Sub OnUi(ByVal control As Control, ByVal change As Action)
+        control.Invoke(change)
+    End Sub
+
     Public Sub Type(ByVal control As Control, ByVal text As String)
-        control.Invoke(New Action(Sub() control.Text = text))
+        OnUi(control, Sub() control.Text = text)
     End Sub
 
     ''' <summary>Clicks without waiting, so that a modal window the click opens does not hold up the script.</summary>
