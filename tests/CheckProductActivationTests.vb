@@ -87,7 +87,8 @@ Public Class CheckProductActivationTests
     End Sub
 
     Private Shared Function CompanyDetails(ByVal form As XtraFrmCheckProductActivation) As XtraUserCtrlEnterCompanyInfo
-        Return Ui.OnUi(form, Function() Ui.Descendants(form).OfType(Of XtraUserCtrlEnterCompanyInfo)().First())
+        ' The form adds them while it loads.
+        Return Ui.WaitUntil(Function() Ui.OnUi(form, Function() Ui.Descendants(form).OfType(Of XtraUserCtrlEnterCompanyInfo)().FirstOrDefault()))
     End Function
 
     Private Shared Function Field(ByVal details As XtraUserCtrlEnterCompanyInfo, ByVal name As String) As Control

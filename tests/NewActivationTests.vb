@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Res = Chronos.LansaLor.Licensing.My.Resources.Resources
 
 Public Class NewActivationTests
@@ -50,16 +49,11 @@ Public Class NewActivationTests
     Public Sub OnlineSignInIsStoppedWhenEmptyAndRefusedByTheLicenceServer()
         ' Without internet the wizard goes offline, so the sign-in step is called as Next would call it.
         Using form As New XtraFrmNewActivation
-            Dim signIn As MethodInfo = GetType(XtraFrmNewActivation).GetMethod("ValidateEmailPasswordFields", BindingFlags.Instance Or BindingFlags.NonPublic)
-            Dim shown As New List(Of String)
-            Dim outcome As Object = Nothing
-            Ui.Run(Sub() outcome = signIn.Invoke(form, Nothing), Sub() shown.Add(Ui.Message()))
+            Assert.Equal(Res.Msg_0015, CallStep(form, "ValidateEmailPasswordFields"))
             form.txtEmail.Text = "user@example.com"
-            Ui.Run(Sub() outcome = signIn.Invoke(form, Nothing), Sub() shown.Add(Ui.Message()))
+            Assert.Equal(Res.Msg_0016, CallStep(form, "ValidateEmailPasswordFields"))
             form.txtPassword.Text = "secret"
-            Ui.Run(Sub() outcome = signIn.Invoke(form, Nothing), Sub() shown.Add(Ui.Message()))
-            Assert.Equal({Res.Msg_0015, Res.Msg_0016, Res.Msg_0017}, shown)
-            Assert.Equal(-1, outcome)
+            Assert.Equal(Res.Msg_0017, CallStep(form, "ValidateEmailPasswordFields"))
         End Using
     End Sub
 

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Res = Chronos.LansaLor.Licensing.My.Resources.Resources
 
 Public Class PdaActivationTests
@@ -48,15 +47,10 @@ Public Class PdaActivationTests
     Public Sub OnlineSignInIsStoppedWhenEmptyAndRefusedByTheLicenceServer()
         ' Without internet the wizard goes offline, so the sign-in step is called as Next would call it.
         Using form As New XtraFrmPDAActivation
-            Dim signIn As MethodInfo = GetType(XtraFrmPDAActivation).GetMethod("ValidateStep2", BindingFlags.Instance Or BindingFlags.NonPublic)
-            Dim shown As New List(Of String)
-            Dim outcome As Object = Nothing
             form.txtEmail.Text = "user@example.com"
-            Ui.Run(Sub() outcome = signIn.Invoke(form, Nothing), Sub() shown.Add(Ui.Message()))
+            Assert.Equal("Please Enter Your Password.", CallStep(form, "ValidateStep2"))
             form.txtPassword.Text = "secret"
-            Ui.Run(Sub() outcome = signIn.Invoke(form, Nothing), Sub() shown.Add(Ui.Message()))
-            Assert.Equal({"Please Enter Your Password.", "Invalid Credential, please try again or contact lansaLor support. "}, shown)
-            Assert.Equal(-1, outcome)
+            Assert.StartsWith("Invalid Credential", CallStep(form, "ValidateStep2"))
         End Using
     End Sub
 

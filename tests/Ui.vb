@@ -46,7 +46,7 @@ Friend Module Ui
 
     Public Function OpenForms() As List(Of Form)
         Try
-            Return Application.OpenForms.Cast(Of Form)().Where(Function(form) form.Visible).ToList()
+            Return Application.OpenForms.Cast(Of Form)().Where(Function(form) form.Visible AndAlso Not form.IsDisposed).ToList()
         Catch ex As InvalidOperationException
             Return New List(Of Form)
         End Try
