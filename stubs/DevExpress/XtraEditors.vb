@@ -290,10 +290,7 @@ Namespace XtraEditors.Controls
 
     Public Class EditorButton
         Public Sub New(ByVal kind As ButtonPredefines)
-            Me.Kind = kind
         End Sub
-
-        Public ReadOnly Property Kind As ButtonPredefines
     End Class
 
     Public Class ImageListBoxItem

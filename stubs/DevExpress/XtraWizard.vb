@@ -64,12 +64,10 @@ Namespace XtraWizard
     Public Class WizardPageChangedEventArgs
         Inherits EventArgs
 
-        Public Sub New(ByVal prevPage As BaseWizardPage, ByVal page As BaseWizardPage)
-            Me.PrevPage = prevPage
+        Public Sub New(ByVal page As BaseWizardPage)
             Me.Page = page
         End Sub
 
-        Public ReadOnly Property PrevPage As BaseWizardPage
         Public ReadOnly Property Page As BaseWizardPage
     End Class
 
@@ -120,9 +118,8 @@ Namespace XtraWizard
             End Get
             Set(ByVal value As BaseWizardPage)
                 If value Is m_SelectedPage OrElse Not Pages.Contains(value) Then Return
-                Dim previous As BaseWizardPage = m_SelectedPage
                 ShowPage(value)
-                RaiseEvent SelectedPageChanged(Me, New WizardPageChangedEventArgs(previous, value))
+                RaiseEvent SelectedPageChanged(Me, New WizardPageChangedEventArgs(value))
             End Set
         End Property
 
