@@ -8,6 +8,7 @@ Public MustInherit Class HostTest
     Protected ReadOnly ApplicationFolder As String
 
     Protected Sub New()
+        LicenceServer.EnsureAnswering()
         g_PublisherName = "Chronos Tests"
         g_ApplicationName = "Run " & Guid.NewGuid().ToString("N")
         g_IsFreeVersion = True
@@ -30,3 +31,38 @@ Public MustInherit Class HostTest
     End Sub
 
 End Class
+
+''' <summary>
+''' Starts the licence-server stand-in (stubs/LicenseServer) under mono when nothing answers on its
+''' port, and ends that process when the test run ends. A server already answering is left as it is.
+''' </summary>
+Friend Module LicenceServer
+
+    Private Const Port As Integer = 8731
+    Private started As Process
+
+    Public Sub EnsureAnswering()
+        If started IsNot Nothing OrElse IsAnswering() Then Return
+        Dim testFolder As String = Path.GetDirectoryName(GetType(LicenceServer).Assembly.Location)
+        Dim server As String = Path.GetFullPath(Path.Combine(testFolder, "..", "..", "..", "..", "stubs", "LicenseServer", "bin", "Debug", "net48", "LicenseServer.exe"))
+        started = Process.Start(New ProcessStartInfo("mono", """" & server & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        started.BeginOutputReadLine()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not started.HasExited Then started.Kill()
+        Dim deadline As Date = Date.Now.AddSeconds(30)
+        Do Until IsAnswering()
+            If started.HasExited OrElse Date.Now > deadline Then Throw New InvalidOperationException("The licence-server stand-in did not start: " & server)
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    Private Function IsAnswering() As Boolean
+        Try
+            Using client As New Net.Sockets.TcpClient("localhost", Port)
+                Return True
+            End Using
+        Catch ex As Net.Sockets.SocketException
+            Return False
+        End Try
+    End Function
+
+End Module

@@ -1,5 +1,9 @@
 Public Class WebServiceTests
 
+    Public Sub New()
+        LicenceServer.EnsureAnswering()
+    End Sub
+
     <Fact>
     Public Sub ClientReachesTheLicenceServerAtTheSettingsUrlAndIsRefused()
         Dim client As New Chronos.LansaLor.Licensing.eStockOnlineActivation.Activation()
