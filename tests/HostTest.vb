@@ -48,11 +48,8 @@ Friend Module LicenceServer
         started = Process.Start(New ProcessStartInfo("mono", """" & server & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         started.BeginOutputReadLine()
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not started.HasExited Then started.Kill()
-        Dim deadline As Date = Date.Now.AddSeconds(30)
-        Do Until IsAnswering()
-            If started.HasExited OrElse Date.Now > deadline Then Throw New InvalidOperationException("The licence-server stand-in did not start: " & server)
-            Threading.Thread.Sleep(100)
-        Loop
+        Ui.WaitUntil(Function() started.HasExited OrElse IsAnswering())
+        If started.HasExited Then Throw New InvalidOperationException("The licence-server stand-in did not start: " & server)
     End Sub
 
     Private Function IsAnswering() As Boolean
