@@ -325,6 +325,7 @@ Module General
                     Continue For
                 Else
                     objReturnStatus = True
+                    Exit For
                 End If
             Catch objPingException As PingException
                 objReturnStatus = False
@@ -332,8 +333,6 @@ Module General
                 ' Mono throws a failed name lookup as it is, where .NET wraps it in a PingException.
                 objReturnStatus = False
             End Try
-
-            Exit For
         Next
 
         ' This stays False when all three pings fail.

@@ -29,6 +29,8 @@ Public Class CheckProductActivationTests
                Sub()
                    Dim form As XtraFrmCheckProductActivation = Ui.WaitFor(Of XtraFrmCheckProductActivation)()
                    Dim details As XtraUserCtrlEnterCompanyInfo = CompanyDetails(form)
+                   ' Each country stands in the drop-down whole, as one item.
+                   Assert.Contains("SAINT VINCENT AND THE GRENADINES", Ui.OnUi(details, Function() details.cboCountry.Properties.Items.Cast(Of String)().ToArray()))
                    Ui.Click(form.cmdNext)
                    Assert.Equal(Res.Msg_0068, Ui.Message())
                    For Each entry In typed
