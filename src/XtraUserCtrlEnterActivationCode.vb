@@ -10,10 +10,10 @@ Public Class XtraUserCtrlEnterActivationCode
 
     End Sub
 
-    Private Sub GetActivationCode(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtActivationCode.KeyPress
+    Private Sub txtActivationCode_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtActivationCode.KeyPress
         ' Enter moves focus to Next only when the trimmed code is non-blank, the same test that
         ' enables Next.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             If txtActivationCode.Text.Trim <> String.Empty Then
                 frmActivation.cmdNext.Focus()
             End If
