@@ -22,15 +22,15 @@ Public Class XtraUserCtrlEnterCompanyInfo
 
     Private Sub txtcompanyName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtcompanyName.KeyPress
         ' Chr(Keys.Enter) is the carriage return character (code 13), which KeyPress delivers for
-        ' Enter. The comparison is done on one-character strings. The key is not marked handled.
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        ' Enter. The key is not marked handled.
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtAddress1.SelectAll()
             Me.txtAddress1.Focus()
         End If
     End Sub
 
     Private Sub txtAddress1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress1.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtAddress2.SelectAll()
             Me.txtAddress2.Focus()
         End If
@@ -46,7 +46,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     End Sub
 
     Private Sub txtAddress2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress2.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtAddress3.SelectAll()
             Me.txtAddress3.Focus()
         End If
@@ -63,7 +63,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     End Sub
 
     Private Sub txtAddress3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress3.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtAddress4.SelectAll()
             Me.txtAddress4.Focus()
         End If
@@ -80,7 +80,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     End Sub
 
     Private Sub txtAddress4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress4.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtCity.SelectAll()
             Me.txtCity.Focus()
         End If
@@ -95,7 +95,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtCity_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCity.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtPostCode.SelectAll()
             Me.txtPostCode.Focus()
         End If
@@ -112,7 +112,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     End Sub
 
     Private Sub txtPostCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPostCode.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.cboState.SelectAll()
             Me.cboState.Focus()
         End If
@@ -133,7 +133,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     ''' from a list.
     ''' </summary>
     Private Sub cboState_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboState.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.cboCountry.SelectAll()
             Me.cboCountry.Focus()
         End If
@@ -150,7 +150,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     End Sub
 
     Private Sub cboCountry_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboCountry.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtContactPerson.SelectAll()
             Me.txtContactPerson.Focus()
         End If
@@ -170,7 +170,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtContactPerson_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtContactPerson.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtPosition.SelectAll()
             Me.txtPosition.Focus()
         End If
@@ -186,7 +186,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtPosition_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPosition.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtEmail.SelectAll()
             Me.txtEmail.Focus()
         End If
@@ -202,7 +202,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtEmail_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEmail.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtCountryCode.SelectAll()
             Me.txtCountryCode.Focus()
         End If
@@ -222,7 +222,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
     ''' it and then the fax country code, which this field prefills.
     ''' </summary>
     Private Sub txtCountryCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCountryCode.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             ' Enter copies the trimmed phone country code into the fax country code, replacing
             ' anything already typed there. For example, " 44 " becomes "44". The copy happens
             ' only when leaving by Enter or Down from this field. Up, Tab or a mouse click leave
@@ -246,7 +246,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtPhone_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPhone.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtFCountryCode.SelectAll()
             Me.txtFCountryCode.Focus()
         End If
@@ -266,7 +266,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtFCountryCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFCountryCode.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtFaxNo.SelectAll()
             Me.txtFaxNo.Focus()
         End If
@@ -282,7 +282,7 @@ Public Class XtraUserCtrlEnterCompanyInfo
         End If
     End Sub
     Private Sub txtFaxNo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFaxNo.KeyPress
-        If CStr(e.KeyChar) = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.txtCompanyURL.SelectAll()
             Me.txtCompanyURL.Focus()
         End If
