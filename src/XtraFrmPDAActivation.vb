@@ -105,14 +105,14 @@ Public Class XtraFrmPDAActivation
             sbAuthen.Append("Date: " + Format(Now, Activation.g_dateformat))
             sbAuthen.Append(vbCrLf)
 
-            Dim SafeFileDialog As New System.Windows.Forms.SaveFileDialog
-            SafeFileDialog.DefaultExt = ".rtf"
-            SafeFileDialog.FileName = System.Environment.MachineName
+            Dim SaveDialog As New System.Windows.Forms.SaveFileDialog
+            SaveDialog.DefaultExt = ".rtf"
+            SaveDialog.FileName = System.Environment.MachineName
 
             Dim strFileName As String = System.Environment.MachineName
-            Dim strResult As System.Windows.Forms.DialogResult = SafeFileDialog.ShowDialog()
-            If strResult = Windows.Forms.DialogResult.OK AndAlso SafeFileDialog.FileName.Trim <> String.Empty Then
-                strFileName = SafeFileDialog.FileName
+            Dim result As System.Windows.Forms.DialogResult = SaveDialog.ShowDialog()
+            If result = Windows.Forms.DialogResult.OK AndAlso SaveDialog.FileName.Trim <> String.Empty Then
+                strFileName = SaveDialog.FileName
                 Dim strWriter As New System.IO.StreamWriter(strFileName)
                 strWriter.Write(sbAuthen.ToString())
                 strWriter.Close()
@@ -136,11 +136,8 @@ Public Class XtraFrmPDAActivation
                     m_IsProceedWithActivation = True
                 Else
                     'the WebService Test
-                    Dim bIsConnected As Boolean = True
-                    If (Not IsInternetConnectionAvailable()) Then bIsConnected = False
-
-                    If (Not bIsConnected) Then
-                        Dim strResult As DialogResult = XtraMessageBox.Show(LookAndFeel, "Unable to access (Step 1: Submit Identification ID) to get this workstation's identification ID, recommended to proceed with Activation Page directly (Step 2: Activation Information)", My.Resources.Msg_Title_INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If (Not IsInternetConnectionAvailable()) Then
+                        XtraMessageBox.Show(LookAndFeel, "Unable to access (Step 1: Submit Identification ID) to get this workstation's identification ID, recommended to proceed with Activation Page directly (Step 2: Activation Information)", My.Resources.Msg_Title_INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         m_IsProceedWithActivation = True
                     Else
                         m_IsProceedWithActivation = False
@@ -169,7 +166,7 @@ Public Class XtraFrmPDAActivation
             End If
             m_IsVerifiedEmailPassword = True
         ElseIf (Me.WizardControlActivation.SelectedPage Is ThirdPage) Then
-            If (Not m_IsIsMoveToFinalPage) Then
+            If (Not m_IsMoveToFinalPage) Then
                 If (ValidateStep3() < 0) Then
                     e.Handled = True
                     Return
@@ -181,8 +178,7 @@ Public Class XtraFrmPDAActivation
                     End If
                 End If
             End If
-            m_IsIsMoveToFinalPage = True
-        ElseIf (e.Page Is FinalPage) Then
+            m_IsMoveToFinalPage = True
         End If
     End Sub
 
@@ -277,7 +273,7 @@ Public Class XtraFrmPDAActivation
 
     Private m_IsContinueGetActivationInfo As Boolean = False
     Private m_IsVerifiedEmailPassword As Boolean = False
-    Private m_IsIsMoveToFinalPage As Boolean = False
+    Private m_IsMoveToFinalPage As Boolean = False
     Private m_IsProceedWithActivation As Boolean = False
 
     Private Sub txtProductSerialNo_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProductSerialNo.EditValueChanged
@@ -293,7 +289,7 @@ Public Class XtraFrmPDAActivation
     End Sub
 
     Private Sub txtActivationCode_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActivationCode.EditValueChanged
-        m_IsIsMoveToFinalPage = False
+        m_IsMoveToFinalPage = False
     End Sub
 
     Private Sub WizardControlActivation_PrevClick(ByVal sender As Object, ByVal e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs) Handles WizardControlActivation.PrevClick
@@ -311,8 +307,6 @@ Public Class XtraFrmPDAActivation
 
     Private Sub WizardControlActivation_SelectedPageChanged(ByVal sender As Object, ByVal e As DevExpress.XtraWizard.WizardPageChangedEventArgs) Handles WizardControlActivation.SelectedPageChanged
         If (e.Page Is FinalPage) Then
-            If (Not m_IsProceedWithActivation) Then
-            End If
             Activation.PDAActivationCode = txtActivationCode.Text
             Activation.ActivatedSuccess = True
         End If
