@@ -180,13 +180,8 @@ Public Class XtraFrmNewActivation
                     DevExpress.XtraEditors.XtraMessageBox.Show(Me.LookAndFeel, My.Resources.Msg_0019, My.Resources.Msg_Title_INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.blnIsValidToActivation = True
                 Else
-                    Dim blnIsNetConnected As Boolean = True
                     If Not IsInternetConnectionAvailable() Then
-                        blnIsNetConnected = False
-                    End If
-                    If Not blnIsNetConnected Then
-                        Dim resIsNetConnected As DialogResult
-                        resIsNetConnected = DevExpress.XtraEditors.XtraMessageBox.Show(Me.LookAndFeel, My.Resources.Msg_No_NetConnection, My.Resources.Msg_Title_INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        DevExpress.XtraEditors.XtraMessageBox.Show(Me.LookAndFeel, My.Resources.Msg_No_NetConnection, My.Resources.Msg_Title_INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Me.blnIsValidToActivation = True
                     Else
 
@@ -256,8 +251,6 @@ Public Class XtraFrmNewActivation
             End If
 
             InitValidateActivationCode = True
-        ElseIf e.Page Is FinalPage Then
-
         End If
 
     End Sub
