@@ -21,8 +21,7 @@ Public Class XtraFrmCheckProductActivation
             ' Check which user control is currently displayed
             Select Case m_CurrentControl
                 Case "XtraUserCtrlEnterCompanyInfo"
-                    Dim uctrlCompInfo As XtraUserCtrlEnterCompanyInfo = m_uctrlCompInfo
-                    With uctrlCompInfo
+                    With m_uctrlCompInfo
                         ' Company name must not be empty
                         If .txtcompanyName.Text.Trim = String.Empty Then
                             XtraMessageBox.Show(LookAndFeel, Msg_0068, Msg_Title_ERR, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1090,8 +1089,6 @@ Public Class XtraFrmCheckProductActivation
 
 #Region "Back Button Click Event"
     Private Sub cmdBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBack.Click
-        Select Case Me.m_CurrentControl
-        End Select
     End Sub
 #End Region
 
